@@ -18,7 +18,7 @@ Public Class frmImportaRamalSGD
 
 #Region "procedimentos"
     Private Sub CarregaDadosConexaoOracle()
-        Dim strSiglaBase As String = GetValorCampoTabela("sigla", "empresa", "id_empresa=" & classPrincipal.intIdEmpresa, "nss", True, "")
+        Dim strSiglaBase As String = GetValorCampoTabela("sigla", "empresa", "id_empresa=" & modLocal.intIdEmpresa, "nss", True, "")
         ' ORACLE_HOME is read from the current control set first. ControlSet001 is tried only when
         ' that value is missing, then ControlSet002, and an empty string results when none has it.
         Dim strOracleHome As String = My.Computer.Registry.GetValue("HKEY_LOCAL_MACHINE\SYSTEM\CurrentControlSet\Control\Session Manager\Environment", "ORACLE_HOME", My.Computer.Registry.GetValue("HKEY_LOCAL_MACHINE\SYSTEM\ControlSet001\Control\Session Manager\Environment", "ORACLE_HOME", My.Computer.Registry.GetValue("HKEY_LOCAL_MACHINE\SYSTEM\ControlSet002\Control\Session Manager\Environment", "ORACLE_HOME", "")))
@@ -59,7 +59,7 @@ Public Class frmImportaRamalSGD
         Dim conf_user As String = ""
         Dim conf_pass As String = ""
 
-        Dim strSiglaBase As String = GetValorCampoTabela("sigla", "empresa", "id_empresa=" & classPrincipal.intIdEmpresa, "nss", True, "")
+        Dim strSiglaBase As String = GetValorCampoTabela("sigla", "empresa", "id_empresa=" & modLocal.intIdEmpresa, "nss", True, "")
 
         ' The setting row is created only the first time, with the sigla in lower case plus
         ' "flx_sgd", e.g. "ABC" gives "abcflx_sgd". It is then read back so the box shows the
@@ -123,7 +123,7 @@ Public Class frmImportaRamalSGD
         Dim rNOYorig As Double = 0
 
         Query = "SELECT * FROM consumidor_lt " & _
-                "ORDER BY NOX ASC NOY ASC "
+                "ORDER BY NOX ASC, NOY ASC "
         If classMySQL.Consultar(Query, rsSql, True, True) Then
             With rsSql
                 If .State = ObjectStateEnum.adStateOpen Then
