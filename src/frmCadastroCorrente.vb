@@ -70,6 +70,7 @@ Public Class frmCadastroCorrente
         strSQL &= "`corrente_minima` = " & classPrincipal.SetDoubleMySql(CDbl(txtCorrenteMinima.Text)) & ", "
         strSQL &= "`corrente_maxima` = " & classPrincipal.SetDoubleMySql(CDbl(txtCorrenteMaxima.Text)) & ", "
         strSQL &= "`unidade` = '" & cbUnidade.SelectedItem.ToString & "', "
+        strSQL &= "`ativo` = " & chkAtivo.Checked & ", "
         strSQL &= "`id_usuario` = " & classPrincipal.usuario.id & ", "
         strSQL &= "`data_hora_usuario` = '" & Format(Now, "yyyy-MM-dd HH:mm:ss") & "' "
 
@@ -200,6 +201,8 @@ Public Class frmCadastroCorrente
         txtDescricao.Clear()
         txtCorrenteMinima.Clear()
         txtCorrenteMaxima.Clear()
+        chkAtivo.Checked = True
+        lbAlteracao.Text = ""
         ' Uses the same single-unit default as on load.
         If cbUnidade.Items.Count = 1 Then
             cbUnidade.SelectedIndex = 0

@@ -152,6 +152,7 @@ Public Class frmCadastroFabricante
         txtCodigo.Clear()
         chkAtivo.Checked = True
         txtDescricao.Clear()
+        txtSigla.Clear()
 
         lbAlteracao.Text = ""
 

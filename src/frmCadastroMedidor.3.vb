@@ -478,6 +478,7 @@ Partial Public Class frmCadastroMedidor
       txtMunicipio.Clear()
       txtUf.Clear()
       txtFaseUc.Clear()
+      txtSituacao.Clear()
       txtUltimaLeitura.Clear()
       txtUltimaLeituraForaPonta.Clear()
       txtUltimaLeituraIntermediaria.Clear()

@@ -394,9 +394,8 @@ Partial Public Class frmCadastroMedidor
     Private Sub cbFontSize_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles cbFontSize.SelectedIndexChanged
         On Error Resume Next
 
-        ' Index -1 (no match) and index 0 are both skipped, so the first listed size is never
-        ' applied from here.
-        If cbFontSize.SelectedIndex > 0 Then
+        ' Index -1 (no match) is skipped; every listed size, the first included, is applied.
+        If cbFontSize.SelectedIndex >= 0 Then
             ' Family and style are kept and only the size changes. The selected item is converted
             ' implicitly to a size.
             txtObservacoes.SelectionFont = New Font(txtObservacoes.SelectionFont.FontFamily, cbFontSize.SelectedItem, txtObservacoes.SelectionFont.Style)

@@ -48,6 +48,7 @@ Public Class frmCadastroPotencia
 			lSql = lSql & "`potencia_minima` = " & SetDoubleMySql(txtPotenciaMinima.Text) & ", "
 			lSql = lSql & "`potencia_maxima` = " & SetDoubleMySql(txtPotenciaMaxima.Text) & ", "
 			lSql = lSql & "`unidade` = '" & cbUnidade.SelectedItem.ToString & "', "
+			lSql = lSql & "`ativo` = " & chkAtivo.Checked & ", "
 			lSql = lSql & "`id_usuario` = " & usuario.id & ", "
 			lSql = lSql & "`data_hora_usuario` = '" & Format(Now, "yyyy-MM-dd HH:mm:ss") & "' "
 			If txtCodigoControle.Text <> "" Then
@@ -148,6 +149,8 @@ Public Class frmCadastroPotencia
 		txtDescricao.Clear()
 		txtPotenciaMinima.Clear()
 		txtPotenciaMaxima.Clear()
+		chkAtivo.Checked = True
+		lbAlteracao.Text = ""
 		If cbUnidade.Items.Count = 1 Then
 			cbUnidade.SelectedIndex = 0
 		Else

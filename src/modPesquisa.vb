@@ -154,11 +154,13 @@ Public Class modPesquisa
     Private Shared p7_fornec_colunasLista() As String = {"`id` AS `id`", _
                                                         "`nome`", _
                                                         "`tipo`", _
+                                                        "`cnpj`", _
                                                         "`municipio`", _
                                                         "`uf`"}
     Private Shared p8_fornec_colunasFiltro() As String = {"`id`", _
                                                          "`nome`", _
                                                          "`tipo`", _
+                                                         "`cnpj`", _
                                                          "`municipio`", _
                                                          "`uf`"}
 

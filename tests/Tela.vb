@@ -58,6 +58,14 @@ Public Module Tela
         Return Aberta(Of T)()
     End Function
 
+    ''' <summary>
+    ''' Presses pTecla on pControle, as the keyboard would raise it.
+    ''' </summary>
+    Public Sub Tecla(ByVal pControle As Control, ByVal pTecla As Keys)
+        GetType(Control).GetMethod("OnKeyDown", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(pControle, {New KeyEventArgs(pTecla)})
+        Processar()
+    End Sub
+
 End Module
 
 ''' <summary>
@@ -69,6 +77,11 @@ Public Class Mensagens
 
     Public ReadOnly Textos As New List(Of String)
     Public Resposta As DialogResult = DialogResult.Yes
+    ''' <summary>
+    ''' Filled by the test to answer a dialog window (ShowDialog) when it opens.
+    ''' </summary>
+    Public Dialogo As Action(Of Form)
+    Private ReadOnly atendidos As New List(Of Form)
     Private WithEvents tmrVigia As New Timer With {.Interval = 50}
 
     Public Sub New()
@@ -86,6 +99,10 @@ Public Class Mensagens
                 Dim escolhido As Button = botoes.Find(Function(b) b.DialogResult = Resposta)
                 If escolhido Is Nothing Then escolhido = botoes(0)
                 escolhido.PerformClick()
+                Exit For
+            ElseIf f.Modal AndAlso Dialogo IsNot Nothing AndAlso Not atendidos.Contains(f) Then
+                atendidos.Add(f)
+                Dialogo(f)
                 Exit For
             End If
         Next
