@@ -26,7 +26,7 @@ Public Class InicioTeste
                 Processar()
             End Using
         Next
-        Assert.Equal(1 + principal.mnuCadastros.DropDownItems.Count, Application.OpenForms.Count)
+        Assert.Equal(principal.mnuCadastros.DropDownItems.Count, principal.OwnedForms.Length)
         principal.Close()
         Processar()
     End Sub

@@ -1,3 +1,4 @@
+Imports System.Linq
 Imports System.Reflection
 
 <Assembly: CollectionBehavior(DisableTestParallelization:=True)>
@@ -50,12 +51,12 @@ Public Module Tela
     ''' <summary>
     ''' Opens the main window as the program does and clicks the menu item pItem.
     ''' </summary>
-    Public Function AbrirPeloMenu(Of T As Form)(ByVal pItem As String) As T
+    Public Function AbrirPeloMenu(Of T As Form)(ByVal pItem As Func(Of frmPrincipal, ToolStripMenuItem)) As T
         Dim principal As New frmPrincipal
         principal.Show()
-        Dim menu As ToolStripMenuItem = principal.MainMenuStrip.Items.Find(pItem, True)(0)
-        menu.PerformClick()
-        Return Aberta(Of T)()
+        pItem(principal).PerformClick()
+        Processar()
+        Return principal.OwnedForms.OfType(Of T).Last
     End Function
 
     ''' <summary>
