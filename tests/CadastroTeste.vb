@@ -104,7 +104,7 @@ Public Class CadastroTeste
     End Sub
 
     <Fact>
-    Public Sub ExcluirSoAparaceParaOAdmin()
+    Public Sub ExcluirSoApareceParaOAdmin()
         Iniciar()
         Executar("INSERT IGNORE INTO `nss`.`usuarios` (`login`, `nome`) VALUES ('operador', 'OPERADOR')")
         Iniciar("operador")
