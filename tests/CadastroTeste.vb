@@ -127,7 +127,7 @@ Public Class CadastroTeste
         Dim medidor As frmCadastroMedidor = AbrirPeloMenu(Of frmCadastroMedidor)(Function(p) p.mnuMedidor)
         medidor.txtCodigoTransformador.Text = id
         medidor.btAddTransformador.PerformClick()
-        Dim tela As frmCadastroTransformador = Aberta(Of frmCadastroTransformador)()
+        Dim tela As frmCadastroTransformador = medidor.OwnedForms.OfType(Of frmCadastroTransformador).Last
         Assert.Same(medidor, tela.Owner)
         Assert.Equal(Format(id, "00000"), tela.txtCodigo.Text)
         Assert.Equal("INST-77", tela.txtInstalacao.Text)

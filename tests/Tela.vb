@@ -42,10 +42,8 @@ Public Module Tela
 
     Public Function Aberta(Of T As Form)() As T
         Processar()
-        For Each f As Form In Application.OpenForms
-            If TypeOf f Is T Then Return f
-        Next
-        Return Nothing
+        ' The last one opened, when earlier tests left others of the same type.
+        Return Application.OpenForms.OfType(Of T).LastOrDefault
     End Function
 
     ''' <summary>
