@@ -137,9 +137,9 @@ Public Class frmCadastroDisjuntor
 
                 Case Keys.E
                     e.SuppressKeyPress = True
-                    ' ToolStripItem.PerformClick does nothing while the button is not Available,
+                    ' Excluir is clicked only while it is Available (Mono's PerformClick clicks a hidden button),
                     ' so Ctrl+E has no effect for users other than admin.
-                    btExcluir.PerformClick()
+                    If btExcluir.Available Then btExcluir.PerformClick()
 
                 Case Keys.L
                     e.SuppressKeyPress = True

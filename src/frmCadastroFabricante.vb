@@ -132,7 +132,7 @@ Public Class frmCadastroFabricante
 
                 Case Keys.E
                     e.SuppressKeyPress = True
-                    btExcluir.PerformClick()
+                    If btExcluir.Available Then btExcluir.PerformClick()
 
                 Case Keys.L
                     e.SuppressKeyPress = True
@@ -145,6 +145,11 @@ Public Class frmCadastroFabricante
                     btFechar.PerformClick()
             End Select
         End If
+    End Sub
+
+    Private Sub frmCadastroFabricante_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
+        'Mostra o botão de excluir fabricante somente se o usuário for Admin
+        btExcluir.Visible = (usuario.login = "admin")
     End Sub
 
     Private Sub Limpar(ByVal pNovoRegistro As Boolean)

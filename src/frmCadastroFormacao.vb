@@ -121,7 +121,7 @@ Public Class frmCadastroFormacao
                     btSalvar.PerformClick()
                 Case Keys.E
                     e.SuppressKeyPress = True
-                    btExcluir.PerformClick()
+                    If btExcluir.Available Then btExcluir.PerformClick()
                 Case Keys.L
                     e.SuppressKeyPress = True
                     btPesquisar.PerformClick()

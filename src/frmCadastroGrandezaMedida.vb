@@ -146,7 +146,7 @@ Public Class frmCadastroGrandezaMedida
                     btSalvar.PerformClick()
                 Case Keys.E
                     e.SuppressKeyPress = True
-                    btExcluir.PerformClick()
+                    If btExcluir.Available Then btExcluir.PerformClick()
                 Case Keys.L
                     e.SuppressKeyPress = True
                     btPesquisar.PerformClick()

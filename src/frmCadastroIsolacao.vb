@@ -122,7 +122,7 @@ Public Class frmCadastroIsolacao
 					btSalvar.PerformClick()
 				Case Keys.E
 					e.SuppressKeyPress = True
-					btExcluir.PerformClick()
+					If btExcluir.Available Then btExcluir.PerformClick()
 				Case Keys.L
 					e.SuppressKeyPress = True
 					btPesquisar.PerformClick()

@@ -112,7 +112,7 @@ Public Class frmCadastroLocalInstalacao
                     btSalvar.PerformClick()
                 Case Keys.E
                     e.SuppressKeyPress = True
-                    btExcluir.PerformClick()
+                    If btExcluir.Available Then btExcluir.PerformClick()
                 Case Keys.L
                     e.SuppressKeyPress = True
                     btPesquisar.PerformClick()

@@ -114,7 +114,7 @@ Public Class frmCadastroMaterial
                     btSalvar.PerformClick()
                 Case Keys.E
                     e.SuppressKeyPress = True
-                    btExcluir.PerformClick()
+                    If btExcluir.Available Then btExcluir.PerformClick()
                 Case Keys.L
                     e.SuppressKeyPress = True
                     btPesquisar.PerformClick()

@@ -376,7 +376,7 @@ Partial Public Class frmCadastroMedidor
 
             Case Keys.E
                e.SuppressKeyPress = True
-               btExcluir.PerformClick()
+               If btExcluir.Available Then btExcluir.PerformClick()
 
             Case Keys.L
                e.SuppressKeyPress = True

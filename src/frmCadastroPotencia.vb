@@ -124,7 +124,7 @@ Public Class frmCadastroPotencia
 					btSalvar.PerformClick()
 				Case Keys.E
 					e.SuppressKeyPress = True
-					btExcluir.PerformClick()
+					If btExcluir.Available Then btExcluir.PerformClick()
 				Case Keys.L
 					e.SuppressKeyPress = True
 					btPesquisar.PerformClick()

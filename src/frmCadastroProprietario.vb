@@ -116,7 +116,7 @@ Public Class frmCadastroProprietario
                     btSalvar.PerformClick()
                 Case Keys.E
                     e.SuppressKeyPress = True
-                    btExcluir.PerformClick()
+                    If btExcluir.Available Then btExcluir.PerformClick()
                 Case Keys.L
                     e.SuppressKeyPress = True
                     btPesquisar.PerformClick()

@@ -124,7 +124,7 @@ Public Class frmCadastroTransformador
 
                 Case Keys.E
                     e.SuppressKeyPress = True
-                    btExcluir.PerformClick()
+                    If btExcluir.Available Then btExcluir.PerformClick()
 
                 Case Keys.L
                     e.SuppressKeyPress = True

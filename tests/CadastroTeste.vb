@@ -1,4 +1,5 @@
 Public Class CadastroTeste
+    Inherits TesteNoBanco
 
     <Fact>
     Public Sub NovoSalvarAlterarLocalizarEExcluir()
@@ -107,14 +108,29 @@ Public Class CadastroTeste
     Public Sub ExcluirSoApareceParaOAdmin()
         Iniciar()
         Executar("INSERT IGNORE INTO `nss`.`usuarios` (`login`, `nome`) VALUES ('operador', 'OPERADOR')")
+        Executar("INSERT INTO `medicao`.`fabricante` (`descricao`) VALUES ('FABRICANTE A EXCLUIR')")
+        Dim id As Integer = Valor("SELECT MAX(`id`) FROM `medicao`.`fabricante`")
+
         Iniciar("operador")
-        Dim tela As frmCadastroProprietario = AbrirPeloMenu(Of frmCadastroProprietario)(Function(p) p.mnuProprietario)
+        Dim tela As frmCadastroFabricante = AbrirPeloMenu(Of frmCadastroFabricante)(Function(p) p.mnuFabricante)
         Assert.False(tela.btExcluir.Available)
+        tela.LocalizarFabricante(id)
+        Using msg As New Mensagens
+            Tecla(tela, Keys.Control Or Keys.E)
+            Assert.Empty(msg.Textos)
+        End Using
+        Assert.Equal(id, Valor("SELECT `id` FROM `medicao`.`fabricante` WHERE `id` = " & id))
         tela.Owner.Close()
 
         Iniciar("admin")
-        tela = AbrirPeloMenu(Of frmCadastroProprietario)(Function(p) p.mnuProprietario)
+        tela = AbrirPeloMenu(Of frmCadastroFabricante)(Function(p) p.mnuFabricante)
         Assert.True(tela.btExcluir.Available)
+        tela.LocalizarFabricante(id)
+        Using msg As New Mensagens
+            Tecla(tela, Keys.Control Or Keys.E)
+            Assert.Equal("Fabricante excluído com sucesso!", msg.Ultima)
+        End Using
+        Assert.Null(Valor("SELECT `id` FROM `medicao`.`fabricante` WHERE `id` = " & id))
         tela.Owner.Close()
     End Sub
 
