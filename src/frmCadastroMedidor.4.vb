@@ -178,25 +178,30 @@ Partial Public Class frmCadastroMedidor
                 txtConstKwh_p.Text = rsConsulta.Fields("const_kwh_p").Value
 
                 ' A null date is shown by unchecking the picker, and its Value is not changed.
+                ' A stored date ticks it, which Mono's picker does not do by itself when Value is set.
                 If IsDBNull(rsConsulta.Fields("data_aquisicao").Value) Then
                     dtpDataAquisicao.Checked = False
                 Else
                     dtpDataAquisicao.Value = rsConsulta.Fields("data_aquisicao").Value
+                    dtpDataAquisicao.Checked = True
                 End If
                 If IsDBNull(rsConsulta.Fields("data_instalacao").Value) Then
                     dtpDataInstalacao.Checked = False
                 Else
                     dtpDataInstalacao.Value = rsConsulta.Fields("data_instalacao").Value
+                    dtpDataInstalacao.Checked = True
                 End If
                 If IsDBNull(rsConsulta.Fields("data_fabricacao").Value) Then
                     dtpDataFabricacao.Checked = False
                 Else
                     dtpDataFabricacao.Value = rsConsulta.Fields("data_fabricacao").Value
+                    dtpDataFabricacao.Checked = True
                 End If
                 If IsDBNull(rsConsulta.Fields("data_desativacao").Value) Then
                     dtpDataDesativacao.Checked = False
                 Else
                     dtpDataDesativacao.Value = rsConsulta.Fields("data_desativacao").Value
+                    dtpDataDesativacao.Checked = True
                 End If
 
                 txtUltimaLeitura.Text = rsConsulta.Fields("ultima_leitura_kwh").Value

@@ -143,7 +143,8 @@ Public Class frmCadastroMedidorNovo
         ' An empty field counts as 0, which the range checks below reject.
         numeroMedidorInicial = Convert.ToInt64(IIf(txtNumeroInicial.Text = "", 0, txtNumeroInicial.Text))
         numeroMedidorFinal = Convert.ToInt64(IIf(txtNumeroFinal.Text = "", 0, txtNumeroFinal.Text))
-        numeroDigitosFormat = nudDigitosFormat.Value
+        ' Read from the text: Mono's NumericUpDown.Value can miss a count just typed.
+        numeroDigitosFormat = Val(nudDigitosFormat.Text)
 
         ' These checks run only in range mode; a single meter is passed on even with zero numbers.
         ' Zero is tested before order so the message names the empty field.

@@ -1,6 +1,7 @@
 Imports Apoio.UI
 
 Public Class MedidorTeste
+    Inherits TesteNoBanco
 
     ''' <summary>
     ''' A meter type of the almox, made anew for each test; its id.
@@ -68,9 +69,11 @@ Public Class MedidorTeste
             Assert.Equal("ELETRÔNICA", tela.txtDescricaoTipoMedicao.Text)
             Assert.False(tela.txtUltimaLeitura.Enabled)
 
+            Assert.True(tela.dtpDataFabricacao.Checked)
             tela.txtModelo.Text = "MOD Y"
             tela.btSalvar.PerformClick()
             Assert.Equal("MOD Y", Valor("SELECT `modelo` FROM `medicao`.`medidor` WHERE `id` = " & id))
+            Assert.Equal(New Date(2020, 5, 10), Valor("SELECT `data_fabricacao` FROM `medicao`.`medidor` WHERE `id` = " & id))
             Assert.Equal("I,O,U", Valor("SELECT GROUP_CONCAT(`operacao` ORDER BY `id`) FROM `medicao`.`auditoria` WHERE `id_registro` = " & id & " AND `tabela` LIKE '%medidor'"))
 
             tela.btExcluir.PerformClick()
@@ -92,7 +95,7 @@ Public Class MedidorTeste
                               Dim novo As frmCadastroMedidorNovo = f
                               novo.RadioButton2.Checked = True
                               novo.txtPrefixo.Text = "FX"
-                              novo.nudDigitosFormat.Value = 4
+                              novo.nudDigitosFormat.Text = "4"
                               novo.txtNumeroInicial.Text = "8"
                               novo.txtNumeroFinal.Text = "10"
                               novo.btConfirmar.PerformClick()
