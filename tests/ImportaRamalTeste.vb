@@ -2,28 +2,40 @@ Imports System.IO
 Imports Microsoft.Win32
 
 Public Class ImportaRamalTeste
+    Inherits TesteNoBanco
 
     <Fact>
     Public Sub AbreComUsuarioDriverEServicoDaEmpresa()
         Iniciar()
         Executar("DELETE FROM `medicao`.`configuracoes` WHERE `nome` LIKE 'integracao.gd.%'")
         Dim pasta As String = Path.Combine(Path.GetTempPath(), "tns_teste")
+        Dim tnsAdmin As String = Environment.GetEnvironmentVariable("TNS_ADMIN")
+        Dim tela As frmImportaRamalSGD
         Directory.CreateDirectory(pasta)
-        File.WriteAllText(Path.Combine(pasta, "tnsnames.ora"), _
-            "# servicos" & vbLf & _
-            "OUTRO =" & vbLf & "  (DESCRIPTION = (ADDRESS = (PROTOCOL = TCP)(HOST = localhost)(PORT = 1521)) (CONNECT_DATA = (SERVICE_NAME = outro)))" & vbLf & _
-            "MEDPROD.LOCAL =" & vbLf & "  (DESCRIPTION = (ADDRESS = (PROTOCOL = TCP)(HOST = localhost)(PORT = 1521)) (CONNECT_DATA = (SERVICE_NAME = medprod)))" & vbLf)
-        Environment.SetEnvironmentVariable("TNS_ADMIN", pasta)
-        Registry.SetValue("HKEY_LOCAL_MACHINE\SOFTWARE\ODBC\ODBCINST.INI\ODBC Drivers", "Oracle ODBC Driver", "Installed")
+        Try
+            File.WriteAllText(Path.Combine(pasta, "tnsnames.ora"), _
+                "# servicos" & vbLf & _
+                "OUTRO =" & vbLf & "  (DESCRIPTION = (ADDRESS = (PROTOCOL = TCP)(HOST = localhost)(PORT = 1521)) (CONNECT_DATA = (SERVICE_NAME = outro)))" & vbLf & _
+                "MEDPROD.LOCAL =" & vbLf & "  (DESCRIPTION = (ADDRESS = (PROTOCOL = TCP)(HOST = localhost)(PORT = 1521)) (CONNECT_DATA = (SERVICE_NAME = medprod)))" & vbLf)
+            Environment.SetEnvironmentVariable("TNS_ADMIN", pasta)
 
-        Dim tela As frmImportaRamalSGD = AbrirPeloMenu(Of frmImportaRamalSGD)(Function(p) p.mnuImportaRamalSGD)
-        Assert.Equal("medflx_sgd", tela.txtUser.Text)
-        Assert.Equal("<SENHA>", tela.txtPass.Text)
-        Assert.Equal("Oracle ODBC Driver", tela.txtDrive.Text)
-        Assert.Equal(pasta, tela.txtTnsNames.Text)
-        Assert.Equal({"OUTRO", "MEDPROD.LOCAL"}, tela.cmbServico.Items.Cast(Of String).ToArray)
-        Assert.Equal("MEDPROD.LOCAL", tela.cmbServico.Text)
-        tela.Owner.Close()
+            ' The test's driver is the only one registered while it runs.
+            Using drivers As New ChaveGuardada(Registry.LocalMachine, "SOFTWARE\ODBC\ODBCINST.INI\ODBC Drivers")
+                drivers.Chave.SetValue("Oracle ODBC Driver", "Installed")
+
+                tela = AbrirPeloMenu(Of frmImportaRamalSGD)(Function(p) p.mnuImportaRamalSGD)
+                Assert.Equal("medflx_sgd", tela.txtUser.Text)
+                Assert.Equal("<SENHA>", tela.txtPass.Text)
+                Assert.Equal("Oracle ODBC Driver", tela.txtDrive.Text)
+                Assert.Equal(pasta, tela.txtTnsNames.Text)
+                Assert.Equal({"OUTRO", "MEDPROD.LOCAL"}, tela.cmbServico.Items.Cast(Of String).ToArray)
+                Assert.Equal("MEDPROD.LOCAL", tela.cmbServico.Text)
+                tela.Owner.Close()
+            End Using
+        Finally
+            Environment.SetEnvironmentVariable("TNS_ADMIN", tnsAdmin)
+            Directory.Delete(pasta, True)
+        End Try
 
         ' The settings are created once, then read as they stand.
         Executar("UPDATE `medicao`.`configuracoes` SET `valor` = 'outro_usuario' WHERE `nome` = 'integracao.gd.user'")

@@ -1,4 +1,5 @@
 Public Class InicioTeste
+    Inherits TesteNoBanco
 
     <Fact>
     Public Sub EntraComLoginCadastradoERecusaOutro()

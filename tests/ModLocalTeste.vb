@@ -1,6 +1,7 @@
 Imports Microsoft.Win32
 
 Public Class ModLocalTeste
+    Inherits TesteNoBanco
 
     <Fact>
     Public Sub AjustarStringDaFormaAosNomes()
@@ -12,19 +13,20 @@ Public Class ModLocalTeste
 
     <Fact>
     Public Sub ProxyLidoDoRegistroComSenhaDecifrada()
-        Dim chave As String = "HKEY_CURRENT_USER\Software\New Service System\" & modLocal.nomeSistema & "\Proxy"
-        Registry.SetValue(chave, "ProxyAtivo", "1")
-        Registry.SetValue(chave, "ProxyHostname", "proxy.local")
-        Registry.SetValue(chave, "ProxyPassword", classPrincipal.Crypt("s3nh@ Forte"))
+        Using proxy As New ChaveGuardada(Registry.CurrentUser, "Software\New Service System\" & modLocal.nomeSistema & "\Proxy")
+            proxy.Chave.SetValue("ProxyAtivo", "1")
+            proxy.Chave.SetValue("ProxyHostname", "proxy.local")
+            proxy.Chave.SetValue("ProxyPassword", classPrincipal.Crypt("s3nh@ Forte"))
 
-        Assert.True(modLocal.GetProxyStatus())
-        Assert.Equal("proxy.local", modLocal.GetProxyHost())
-        Assert.NotEqual("s3nh@ Forte", Registry.GetValue(chave, "ProxyPassword", ""))
-        Assert.Equal("s3nh@ Forte", modLocal.GetProxyPass())
+            Assert.True(modLocal.GetProxyStatus())
+            Assert.Equal("proxy.local", modLocal.GetProxyHost())
+            Assert.NotEqual("s3nh@ Forte", proxy.Chave.GetValue("ProxyPassword", ""))
+            Assert.Equal("s3nh@ Forte", modLocal.GetProxyPass())
 
-        Registry.CurrentUser.DeleteSubKeyTree("Software\New Service System\" & modLocal.nomeSistema & "\Proxy")
-        Assert.False(modLocal.GetProxyStatus())
-        Assert.Equal("", modLocal.GetProxyPass())
+            proxy.Esvaziar()
+            Assert.False(modLocal.GetProxyStatus())
+            Assert.Equal("", modLocal.GetProxyPass())
+        End Using
     End Sub
 
     <Fact>

@@ -1,6 +1,7 @@
 Imports Apoio.UI
 
 Public Class PesquisaTeste
+    Inherits TesteNoBanco
 
     Private Function Coluna(ByVal pPesquisa As frmPesquisaSimples, ByVal pTitulo As String) As Integer
         For Each c As DataGridViewColumn In pPesquisa.dgvResultado.Columns

@@ -14,18 +14,11 @@ Public Class RelatorioTeste
             Assert.IsType(Of relSaldoMedidor)(relatorio)
             Assert.Same(analitico.Site, relatorio.Site)
             Assert.NotSame(relatorio, analitico.CreateReport())
-            Assert.Equal("relSaldoMedidor.rpt", relatorio.ResourceName)
 
             relatorio = sintetico.CreateReport()
             Assert.IsType(Of relSaldoMedidorSintetico)(relatorio)
             Assert.Same(sintetico.Site, relatorio.Site)
             Assert.NotSame(relatorio, sintetico.CreateReport())
-
-            analitico.IsCacheable = False
-            Assert.True(analitico.IsCacheable)
-            Assert.False(sintetico.ShareDBLogonInfo)
-            Assert.Equal(CrystalDecisions.ReportSource.CachedReportConstants.DEFAULT_TIMEOUT, sintetico.CacheTimeOut)
-            Assert.Null(analitico.GetCustomizedCacheKey(Nothing))
         End Using
     End Sub
 

@@ -1,5 +1,6 @@
 Imports System.Linq
 Imports System.Reflection
+Imports Microsoft.Win32
 
 <Assembly: CollectionBehavior(DisableTestParallelization:=True)>
 
@@ -115,6 +116,75 @@ Public Class Mensagens
 
     Public Sub Dispose() Implements IDisposable.Dispose
         tmrVigia.Dispose()
+    End Sub
+
+End Class
+
+''' <summary>
+''' A test class that writes to the database: each of its tests runs in a transaction of its own on
+''' the shared connection, rolled back when the test ends, so the tables hold after it what they held
+''' before it.
+''' </summary>
+Public MustInherit Class TesteNoBanco
+    Implements IDisposable
+
+    Protected Sub New()
+        Iniciar()
+        Executar("START TRANSACTION")
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        Executar("ROLLBACK")
+    End Sub
+
+End Class
+
+''' <summary>
+''' A registry key emptied for a test; Dispose puts back the values it held, or removes what the test
+''' created where it did not exist.
+''' </summary>
+Public Class ChaveGuardada
+    Implements IDisposable
+
+    Public ReadOnly Chave As RegistryKey
+    Private ReadOnly raiz As RegistryKey
+    Private ReadOnly criada As String
+    Private ReadOnly valores As New Dictionary(Of String, Object)
+    Private ReadOnly tipos As New Dictionary(Of String, RegistryValueKind)
+
+    Public Sub New(ByVal pRaiz As RegistryKey, ByVal pCaminho As String)
+        raiz = pRaiz
+        Dim partes() As String = pCaminho.Split("\"c)
+        For i As Integer = 1 To partes.Length
+            Dim parcial As String = String.Join("\", partes, 0, i)
+            Using existente As RegistryKey = raiz.OpenSubKey(parcial)
+                If existente Is Nothing Then
+                    criada = parcial
+                    Exit For
+                End If
+            End Using
+        Next
+        Chave = raiz.CreateSubKey(pCaminho)
+        For Each nome As String In Chave.GetValueNames
+            valores(nome) = Chave.GetValue(nome, Nothing, RegistryValueOptions.DoNotExpandEnvironmentNames)
+            tipos(nome) = Chave.GetValueKind(nome)
+        Next
+        Esvaziar()
+    End Sub
+
+    Public Sub Esvaziar()
+        For Each nome As String In Chave.GetValueNames
+            Chave.DeleteValue(nome)
+        Next
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        Esvaziar()
+        For Each nome As String In valores.Keys
+            Chave.SetValue(nome, valores(nome), tipos(nome))
+        Next
+        Chave.Close()
+        If criada IsNot Nothing Then raiz.DeleteSubKeyTree(criada)
     End Sub
 
 End Class
