@@ -286,7 +286,7 @@ Public Class frmCadastroCorrente
     Private Sub txtCodigo_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txtCodigo.KeyDown
 
         If e.KeyCode = Keys.Enter Then
-            If txtCodigo.Text <> "" Then
+            If Integer.TryParse(txtCodigo.Text, Nothing) Then
                 e.SuppressKeyPress = True
                 ' The text is converted to Integer when passed. SomenteInteger limits the keys
                 ' that can be typed.

@@ -227,7 +227,7 @@ Public Class frmCadastroDisjuntor
     Private Sub txtCodigo_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txtCodigo.KeyDown
 
         If e.KeyCode = Keys.Enter Then
-            If txtCodigo.Text <> "" Then
+            If Integer.TryParse(txtCodigo.Text, Nothing) Then
                 e.SuppressKeyPress = True
                 Call LocalizarDisjuntor(CInt(txtCodigo.Text))
             End If

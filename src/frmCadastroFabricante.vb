@@ -156,6 +156,7 @@ Public Class frmCadastroFabricante
         txtCodigoControle.Clear()
         txtCodigo.Clear()
         chkAtivo.Checked = True
+        chk_Croqui.Checked = True
         txtDescricao.Clear()
         txtSigla.Clear()
 
@@ -215,7 +216,7 @@ Public Class frmCadastroFabricante
 
     Private Sub txtCodigo_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txtCodigo.KeyDown
         If e.KeyCode = Keys.Enter Then
-            If txtCodigo.Text <> "" Then
+            If Integer.TryParse(txtCodigo.Text, Nothing) Then
                 e.SuppressKeyPress = True
                 Call LocalizarFabricante(CInt(txtCodigo.Text))
             End If

@@ -190,7 +190,7 @@ Public Class frmCadastroFormacao
 
     Private Sub txtCodigo_KeyDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txtCodigo.KeyDown
         If (e.KeyCode = Keys.Enter) Then
-            If txtCodigo.Text <> "" Then
+            If Integer.TryParse(txtCodigo.Text, Nothing) Then
                 e.SuppressKeyPress = True
                 LocalizarFormacao(CInt(txtCodigo.Text))
             End If

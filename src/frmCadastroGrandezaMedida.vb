@@ -176,6 +176,7 @@ Public Class frmCadastroGrandezaMedida
         txtCodigoControle.Clear()
         txtCodigo.Clear()
         chkAtivo.Checked = True
+        chk_Croqui.Checked = True
         txtDescricao.Clear()
         lbAlteracao.Text = ""
 
@@ -228,8 +229,8 @@ Public Class frmCadastroGrandezaMedida
     Private Sub txtCodigo_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txtCodigo.KeyDown
 
         If e.KeyCode = Keys.Enter Then
-            ' Enter on an empty code does nothing.
-            If txtCodigo.Text <> "" Then
+            ' Enter on an empty code, or on one that is not a whole number, does nothing.
+            If Integer.TryParse(txtCodigo.Text, Nothing) Then
                 e.SuppressKeyPress = True
                 LocalizarGrandezaMedida(CInt(txtCodigo.Text))
             End If

@@ -206,7 +206,7 @@ Public Class frmCadastroIsolacao
 
 	Private Sub txtCodigo_KeyDown(sender As Object, e As System.Windows.Forms.KeyEventArgs) Handles txtCodigo.KeyDown
 		If e.KeyCode = Keys.Enter Then
-			If txtCodigo.Text <> "" Then
+			If Integer.TryParse(txtCodigo.Text, Nothing) Then
 				e.SuppressKeyPress = True
 				LocalizarIsolacao(txtCodigo.Text)
 			End If

@@ -182,7 +182,7 @@ Public Class frmCadastroLocalInstalacao
     End Sub
     Private Sub txtCodigo_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txtCodigo.KeyDown
         If e.KeyCode = Keys.Enter Then
-            If txtCodigo.Text <> "" Then
+            If Integer.TryParse(txtCodigo.Text, Nothing) Then
                 e.SuppressKeyPress = True
                 LocalizarLocalInstalacao(CInt(txtCodigo.Text))
             End If

@@ -188,7 +188,7 @@ Public Class frmCadastroMaterial
 
     Private Sub txtCodigo_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txtCodigo.KeyDown
         If e.KeyCode = Keys.Enter Then
-            If Me.txtCodigo.Text <> "" Then
+            If Integer.TryParse(Me.txtCodigo.Text, Nothing) Then
                 e.SuppressKeyPress = True
                 LocalizarMaterial(Me.txtCodigo.Text)
             End If

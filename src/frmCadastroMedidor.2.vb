@@ -60,7 +60,7 @@ Partial Public Class frmCadastroMedidor
 
         ' Checks run in order and stop at the first empty field, putting focus on it.
         If txtCodigoAlmox.Text = "" Then
-            MessageBox.Show("Por favor, digite o código do medidor no Almox!", "Cadastro de Medidores", MessageBoxButtons.YesNo, MessageBoxIcon.Exclamation)
+            MessageBox.Show("Por favor, digite o código do medidor no Almox!", "Cadastro de Medidores", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
             txtCodigoAlmox.Select()
             Exit Sub
         End If

@@ -393,7 +393,7 @@ Partial Public Class frmCadastroMedidor
     Private Sub txtCodigo_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txtCodigo.KeyDown
 
         If e.KeyCode = Keys.Enter Then
-            If txtCodigo.Text <> "" Then
+            If Integer.TryParse(txtCodigo.Text, Nothing) Then
                 ' Suppressing the key stops Enter from reaching KeyPress and the numeric filter.
                 e.SuppressKeyPress = True
                 ' The text is converted implicitly to Integer, so it must be a whole number within

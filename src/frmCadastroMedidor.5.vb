@@ -122,7 +122,7 @@ Partial Public Class frmCadastroMedidor
     ''' </summary>
     Private Sub txtCodigoTransformador_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txtCodigoTransformador.KeyDown
         If (e.KeyCode = Keys.Enter) Then
-            If txtCodigoTransformador.Text <> "" Then
+            If Integer.TryParse(txtCodigoTransformador.Text, Nothing) Then
                 e.SuppressKeyPress = True
                 Call LocalizarTransformador(CInt(txtCodigoTransformador.Text))
             End If
@@ -278,11 +278,11 @@ Partial Public Class frmCadastroMedidor
 
     Private Sub txtCodigoTipoMedidorAlmox_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txtCodigoTipoMedidorAlmox.KeyDown
         If (e.KeyCode = Keys.Enter) Then
-            ' Enter triggers a lookup only when a code was typed. Suppressing the key keeps the
+            ' Enter triggers a lookup only when a whole-number code was typed. Suppressing the key keeps the
             ' Enter from reaching KeyPress.
-            If txtCodigoTipoMedidorAlmox.Text <> "" Then
+            If Integer.TryParse(txtCodigoTipoMedidorAlmox.Text, Nothing) Then
                 e.SuppressKeyPress = True
-                ' CInt relies on the KeyPress filter having kept the text to integer digits.
+                ' CInt relies on the check above having found a whole number (a paste skips the KeyPress filter).
                 Call LocalizarTipoMedidorAlmox(CInt(txtCodigoTipoMedidorAlmox.Text))
             End If
         ElseIf (e.KeyCode = Keys.F3) Then

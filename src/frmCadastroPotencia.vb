@@ -44,7 +44,7 @@ Public Class frmCadastroPotencia
 			Else
 				lSql = "UPDATE " & bd_medicao & ".`potencia` SET "
 			End If
-			lSql = lSql & "`descricao` = '" & txtDescricao.Text & "', "
+			lSql = lSql & "`descricao` = @p0, "
 			lSql = lSql & "`potencia_minima` = " & SetDoubleMySql(txtPotenciaMinima.Text) & ", "
 			lSql = lSql & "`potencia_maxima` = " & SetDoubleMySql(txtPotenciaMaxima.Text) & ", "
 			lSql = lSql & "`unidade` = '" & cbUnidade.SelectedItem.ToString & "', "
@@ -55,7 +55,7 @@ Public Class frmCadastroPotencia
 				lSql = lSql & "WHERE `id` = " & txtCodigoControle.Text & " "
 			End If
 
-			If Executar(lSql, True, True, 0) Then
+			If ExecutarComParametros(lSql, True, 0, txtDescricao.Text) Then
 
 				If txtCodigoControle.Text = "" Then
 					txtCodigoControle.Text = Format(GetLastInsertID("potencia"), "00000")
@@ -214,7 +214,7 @@ Public Class frmCadastroPotencia
 	Private Sub txtCodigo_KeyDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txtCodigo.KeyDown
 
 		If e.KeyCode = Keys.Enter Then
-			If txtCodigo.Text <> "" Then
+			If Integer.TryParse(txtCodigo.Text, Nothing) Then
 				e.SuppressKeyPress = True
 				LocalizarPotencia(CInt(txtCodigo.Text))
 			End If

@@ -21,7 +21,7 @@ Module modSgdIxrora
         ' The statement is one string built by concatenation. Every appended piece ends with a
         ' comma except the last, which ends with a semicolon, so new rows go before the final
         ' piece or the semicolon has to move.
-        sql = "INSERT INTO mcpse_bitola"
+        sql = "INSERT INTO mcpse_bitola VALUES "
         ' Each row holds four quoted text values. The third is a two-digit code kept as text, so
         ' leading zeros such as '01' survive.
         sql += "('674','A4','01','1 AWG'),('674','A4','02','2 AWG'),('674','A4','03','anterior até 250 MCM'),('674','A4','04','4 AWG'),"

@@ -88,12 +88,13 @@ Public Class CadastroTeste
     End Sub
 
     <Fact>
-    Public Sub NovoDoFabricanteLimpaASigla()
+    Public Sub NovoLimpaSiglaECroqui()
         Iniciar()
-        Executar("INSERT INTO `medicao`.`fabricante` (`descricao`, `sigla`) VALUES ('FABRICANTE COM SIGLA', 'FCS')")
+        Executar("INSERT INTO `medicao`.`fabricante` (`descricao`, `sigla`, `croqui`) VALUES ('FABRICANTE COM SIGLA', 'FCS', 0)")
         Dim tela As frmCadastroFabricante = AbrirPeloMenu(Of frmCadastroFabricante)(Function(p) p.mnuFabricante)
         tela.LocalizarFabricante(Valor("SELECT MAX(`id`) FROM `medicao`.`fabricante`"))
         Assert.Equal("FCS", tela.txtSigla.Text)
+        Assert.False(tela.chk_Croqui.Checked)
 
         Using msg As New Mensagens
             tela.btNovo.PerformClick()
@@ -101,7 +102,16 @@ Public Class CadastroTeste
             tela.btSalvar.PerformClick()
         End Using
         Assert.Equal("", Valor("SELECT `sigla` FROM `medicao`.`fabricante` WHERE `id` = " & CInt(tela.txtCodigo.Text)))
+        Assert.Equal(True, Valor("SELECT `croqui` FROM `medicao`.`fabricante` WHERE `id` = " & CInt(tela.txtCodigo.Text)))
         tela.Owner.Close()
+
+        Executar("INSERT INTO `medicao`.`grandeza_medida` (`descricao`, `croqui`) VALUES ('GRANDEZA SEM CROQUI', 0)")
+        Dim grandeza As frmCadastroGrandezaMedida = AbrirPeloMenu(Of frmCadastroGrandezaMedida)(Function(p) p.mnuGrandezaMedida)
+        grandeza.LocalizarGrandezaMedida(Valor("SELECT MAX(`id`) FROM `medicao`.`grandeza_medida`"))
+        Assert.False(grandeza.chk_Croqui.Checked)
+        grandeza.btNovo.PerformClick()
+        Assert.True(grandeza.chk_Croqui.Checked)
+        grandeza.Owner.Close()
     End Sub
 
     <Fact>
