@@ -110,7 +110,7 @@ Public Class frmCadastroFabricante
     ''' <summary>
     ''' This assumes the form was shown with an Owner; when Owner is Nothing this line throws.
     ''' </summary>
-    Private Sub frmCadastroTensao_FormClosed(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
+    Private Sub frmCadastroFabricante_FormClosed(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
         Me.Owner.BringToFront()
         Me.Dispose()
     End Sub

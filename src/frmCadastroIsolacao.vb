@@ -164,7 +164,7 @@ Public Class frmCadastroIsolacao
 
 	End Sub
 
-	Public Sub LocalizarIsolacao(ByVal pIdFormacao As Integer)
+	Public Sub LocalizarIsolacao(ByVal pIdIsolacao As Integer)
 		Dim strSql As String
 		Dim RS As New ADODB.Recordset
 
@@ -172,12 +172,12 @@ Public Class frmCadastroIsolacao
 
 		strSql = "SELECT `descricao`, `sigla`, `ativo`, `data_hora_usuario` "
 		strSql = strSql & "FROM " & bd_medicao & ".`ramal_isolacao` "
-		strSql = strSql & "WHERE `id` = " & pIdFormacao & " "
+		strSql = strSql & "WHERE `id` = " & pIdIsolacao & " "
 		If classMySQL.Consultar(strSql, RS, True, True) Then
 
 			If RS.RecordCount > 0 Then
 
-				txtCodigoControle.Text = Format(pIdFormacao, "00000")
+				txtCodigoControle.Text = Format(pIdIsolacao, "00000")
 				txtCodigo.Text = txtCodigoControle.Text
 				txtDescricao.Text = RS.Fields("descricao").Value.ToString
 				txtSigla.Text = RS.Fields("sigla").Value.ToString

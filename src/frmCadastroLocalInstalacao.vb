@@ -95,13 +95,13 @@ Public Class frmCadastroLocalInstalacao
         Me.Close()
     End Sub
 
-    Private Sub frmCadastroTensao_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles MyBase.FormClosed
+    Private Sub frmCadastroLocalInstalacao_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles MyBase.FormClosed
         ' The form must be shown with an owner, since Owner is read here without a check.
         Me.Owner.BringToFront()
         Me.Dispose()
     End Sub
 
-    Private Sub frmCadastroFabricante_KeyDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
+    Private Sub frmCadastroLocalInstalacao_KeyDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
         If e.Control Then
             Select Case e.KeyCode
                 Case Keys.N

@@ -187,7 +187,7 @@ Partial Public Class frmCadastroMedidor
 
 #Region "TEXTBOX TIPO_MEDIDOR_ALMOX"
 
-    Private Sub btPesquisarTipoMedidor_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btPesquisarTipoMedidorAlmox.Click
+    Private Sub btPesquisarTipoMedidorAlmox_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btPesquisarTipoMedidorAlmox.Click
         Call PesquisarTipoMedidorAlmox(Me, "LocalizarTipoMedidorAlmox", strBD_Medicao, "")
     End Sub
 
@@ -312,7 +312,7 @@ Partial Public Class frmCadastroMedidor
 #End Region
 
 
-    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
+    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btAtualizarComboTipoPadraoMedicao.Click
         Call FillComboBox(cbTipoPadraoMedicao, "tipo_padrao_medicao")
     End Sub
 
@@ -369,7 +369,7 @@ Partial Public Class frmCadastroMedidor
         End With
     End Sub
 
-    Private Sub txtDescricao_SelectionChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtObservacoes.SelectionChanged
+    Private Sub txtObservacoes_SelectionChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtObservacoes.SelectionChanged
         On Error Resume Next
 
         ' A button is checked only when the style equals exactly that one flag. Bold together with

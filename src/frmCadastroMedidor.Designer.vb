@@ -55,7 +55,7 @@ Partial Class frmCadastroMedidor
         Me.Label12 = New System.Windows.Forms.Label
         Me.GroupBox4 = New System.Windows.Forms.GroupBox
         Me.btAddTransformador = New System.Windows.Forms.Button
-        Me.Button1 = New System.Windows.Forms.Button
+        Me.btAtualizarComboTipoPadraoMedicao = New System.Windows.Forms.Button
         Me.cbTipoPadraoMedicao = New System.Windows.Forms.ComboBox
         Me.txtDescricaoGrandezaMedida = New System.Windows.Forms.TextBox
         Me.txtDescricaoTipoMedicao = New System.Windows.Forms.TextBox
@@ -685,7 +685,7 @@ Partial Class frmCadastroMedidor
         'GroupBox4
         '
         Me.GroupBox4.Controls.Add(Me.btAddTransformador)
-        Me.GroupBox4.Controls.Add(Me.Button1)
+        Me.GroupBox4.Controls.Add(Me.btAtualizarComboTipoPadraoMedicao)
         Me.GroupBox4.Controls.Add(Me.cbTipoPadraoMedicao)
         Me.GroupBox4.Controls.Add(Me.txtDescricaoGrandezaMedida)
         Me.GroupBox4.Controls.Add(Me.txtDescricaoTipoMedicao)
@@ -736,15 +736,15 @@ Partial Class frmCadastroMedidor
         Me.btAddTransformador.TabIndex = 47
         Me.btAddTransformador.UseVisualStyleBackColor = True
         '
-        'Button1
+        'btAtualizarComboTipoPadraoMedicao
         '
-        Me.Button1.Image = CType(resources.GetObject("Button1.Image"), System.Drawing.Image)
-        Me.Button1.Location = New System.Drawing.Point(562, 166)
-        Me.Button1.Name = "Button1"
-        Me.Button1.Size = New System.Drawing.Size(24, 25)
-        Me.Button1.TabIndex = 17
-        Me.Button1.TabStop = False
-        Me.Button1.UseVisualStyleBackColor = True
+        Me.btAtualizarComboTipoPadraoMedicao.Image = CType(resources.GetObject("btAtualizarComboTipoPadraoMedicao.Image"), System.Drawing.Image)
+        Me.btAtualizarComboTipoPadraoMedicao.Location = New System.Drawing.Point(562, 166)
+        Me.btAtualizarComboTipoPadraoMedicao.Name = "btAtualizarComboTipoPadraoMedicao"
+        Me.btAtualizarComboTipoPadraoMedicao.Size = New System.Drawing.Size(24, 25)
+        Me.btAtualizarComboTipoPadraoMedicao.TabIndex = 17
+        Me.btAtualizarComboTipoPadraoMedicao.TabStop = False
+        Me.btAtualizarComboTipoPadraoMedicao.UseVisualStyleBackColor = True
         '
         'cbTipoPadraoMedicao
         '

@@ -83,7 +83,7 @@ Partial Public Class frmCadastroMedidor
     Friend WithEvents txtDescricaoTipoMedicao As System.Windows.Forms.TextBox
     Friend WithEvents lblSituacao As System.Windows.Forms.Label
     Friend WithEvents txtSituacao As System.Windows.Forms.TextBox
-    Friend WithEvents Button1 As System.Windows.Forms.Button
+    Friend WithEvents btAtualizarComboTipoPadraoMedicao As System.Windows.Forms.Button
     Friend WithEvents cbTipoPadraoMedicao As System.Windows.Forms.ComboBox
     Friend WithEvents TabControl1 As System.Windows.Forms.TabControl
     Friend WithEvents TabPage1 As System.Windows.Forms.TabPage

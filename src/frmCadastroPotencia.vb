@@ -265,7 +265,7 @@ Public Class frmCadastroPotencia
 		MontaDescricao()
 	End Sub
 
-	Private Sub txtpotenciaMaxima_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtPotenciaMaxima.TextChanged
+	Private Sub txtPotenciaMaxima_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtPotenciaMaxima.TextChanged
 		MontaDescricao()
 	End Sub
 

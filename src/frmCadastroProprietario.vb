@@ -99,13 +99,13 @@ Public Class frmCadastroProprietario
     End Sub
 
     '/// fechar form
-    Private Sub frmCadastroTensao_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
+    Private Sub frmCadastroProprietario_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
         Me.Owner.BringToFront()
         Me.Dispose()
     End Sub
 
     '/// tecla de atalho
-    Private Sub frmCadastroproprietario_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles MyBase.KeyDown
+    Private Sub frmCadastroProprietario_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles MyBase.KeyDown
         If e.Control Then
             Select Case e.KeyCode
                 Case Keys.N

@@ -10,7 +10,7 @@ Imports CrystalDecisions.ReportSource
 ''' </summary>
 Module modSgdIxrora
 
-    Private Sub ImportaCabiBitola()
+    Private Sub ImportaCaboBitola()
         Dim sql As String = "SELECT * FROM CABO_BITOLA"
         Dim rs As ADODB.Recordset = New ADODB.Recordset
 
