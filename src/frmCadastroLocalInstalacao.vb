@@ -146,7 +146,7 @@ Public Class frmCadastroLocalInstalacao
             txtCodigo.Select()
         End If
     End Sub
-    Public Sub LocalizarLocalInstalacao(ByVal pIdlocal_instalacao As Integer)
+    Public Sub LocalizarLocalInstalacao(ByVal pIdLocalInstalacao As Integer)
         Dim strSQL As String = ""
         Dim rstTemp As New ADODB.Recordset
 
@@ -156,12 +156,12 @@ Public Class frmCadastroLocalInstalacao
 
         strSQL = "SELECT `descricao`, `ativo`, `data_hora_usuario` "
         strSQL = strSQL & "FROM " & bd_medicao & ".`local_instalacao` "
-        strSQL = strSQL & "WHERE `id` = " & pIdlocal_instalacao & " "
+        strSQL = strSQL & "WHERE `id` = " & pIdLocalInstalacao & " "
 
         If Modulos.classMySQL.Consultar(strSQL, rstTemp, True, True) Then
             'Locais de Instalação
             If rstTemp.RecordCount > 0 Then
-                txtCodigoControle.Text = Format(pIdlocal_instalacao, "00000")
+                txtCodigoControle.Text = Format(pIdLocalInstalacao, "00000")
                 txtCodigo.Text = txtCodigoControle.Text
                 txtDescricao.Text = rstTemp("descricao").Value.ToString
                 chkAtivo.Checked = CBool(rstTemp("ativo").Value)

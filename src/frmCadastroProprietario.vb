@@ -156,7 +156,7 @@ Public Class frmCadastroProprietario
     End Sub
 
     '/// rotinas de localizar
-    Public Sub LocalizarProprietario(ByVal pIdproprietario As Integer)
+    Public Sub LocalizarProprietario(ByVal pIdProprietario As Integer)
         Dim strSQL As String = ""
         Dim rs As New ADODB.Recordset
 
@@ -165,13 +165,13 @@ Public Class frmCadastroProprietario
         '/// buscando dados do proprietário
         strSQL = "SELECT `descricao`, `sigla`, `ativo`, `data_hora_usuario` "
         strSQL = strSQL & "FROM " & bd_medicao & ".`proprietario` "
-        strSQL = strSQL & "WHERE `id` = " & pIdproprietario & " "
+        strSQL = strSQL & "WHERE `id` = " & pIdProprietario & " "
 
         '/// executar consulta sql
         If classMySQL.Consultar(strSQL, rs, True, True) Then
 
             If rs.RecordCount > 0 Then
-                txtCodigoControle.Text = Format(pIdproprietario, "00000")
+                txtCodigoControle.Text = Format(pIdProprietario, "00000")
                 txtCodigo.Text = txtCodigoControle.Text
                 txtDescricao.Text = rs.Fields("descricao").Value.ToString()
                 txtSigla.Text = rs.Fields("sigla").Value.ToString()
