@@ -91,7 +91,6 @@ Public Class CachedrelSaldoMedidor
   Public Overridable Function GetCustomizedCacheKey(ByVal request As RequestContext) As String Implements CrystalDecisions.ReportSource.ICachedReport.GetCustomizedCacheKey
     ' Returns Nothing for every request, so the request never contributes to the key from this
     ' method.
-    Dim key As String = Nothing
-    Return key
+    Return Nothing
   End Function
 End Class

@@ -90,7 +90,6 @@ Public Class CachedrelSaldoMedidorSintetico
   Public Overridable Function GetCustomizedCacheKey(ByVal request As RequestContext) As String Implements CrystalDecisions.ReportSource.ICachedReport.GetCustomizedCacheKey
     ' Nothing, not String.Empty, is returned regardless of the request, so this method adds
     ' nothing request-specific to the key.
-    Dim key As String = Nothing
-    Return key
+    Return Nothing
   End Function
 End Class

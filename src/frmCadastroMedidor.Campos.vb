@@ -226,10 +226,10 @@ Partial Public Class frmCadastroMedidor
                 ' fase_ligacao holds phase letters, and each box is checked when its letter
                 ' appears anywhere in the text. For example, "ABN" checks A, B and N and leaves C
                 ' unchecked.
-                chkFaseA.Checked = IIf(rsTemp.Fields("fase_ligacao").Value.ToString.Contains("A"), True, False)
-                chkFaseB.Checked = IIf(rsTemp.Fields("fase_ligacao").Value.ToString.Contains("B"), True, False)
-                chkFaseC.Checked = IIf(rsTemp.Fields("fase_ligacao").Value.ToString.Contains("C"), True, False)
-                chkFaseN.Checked = IIf(rsTemp.Fields("fase_ligacao").Value.ToString.Contains("N"), True, False)
+                chkFaseA.Checked = rsTemp.Fields("fase_ligacao").Value.ToString.Contains("A")
+                chkFaseB.Checked = rsTemp.Fields("fase_ligacao").Value.ToString.Contains("B")
+                chkFaseC.Checked = rsTemp.Fields("fase_ligacao").Value.ToString.Contains("C")
+                chkFaseN.Checked = rsTemp.Fields("fase_ligacao").Value.ToString.Contains("N")
                 ' A NULL column gives an empty string from ToString, so missing ids fall back to 0
                 ' and missing descriptions to "".
                 txtCodigoAlmox.Text = CInt(IIf(String.IsNullOrEmpty(rsTemp.Fields("id_almox").Value.ToString), 0, rsTemp.Fields("id_almox").Value.ToString))

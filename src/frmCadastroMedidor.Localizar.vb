@@ -44,10 +44,10 @@ Partial Public Class frmCadastroMedidor
 
                 ' Each phase box is set independently from the letters in fase_ligacao. For
                 ' example, "ABN" checks A, B and N and leaves C unchecked.
-                chkFaseA.Checked = IIf(rsConsulta.Fields("fase_ligacao").Value.ToString.Contains("A"), True, False)
-                chkFaseB.Checked = IIf(rsConsulta.Fields("fase_ligacao").Value.ToString.Contains("B"), True, False)
-                chkFaseC.Checked = IIf(rsConsulta.Fields("fase_ligacao").Value.ToString.Contains("C"), True, False)
-                chkFaseN.Checked = IIf(rsConsulta.Fields("fase_ligacao").Value.ToString.Contains("N"), True, False)
+                chkFaseA.Checked = rsConsulta.Fields("fase_ligacao").Value.ToString.Contains("A")
+                chkFaseB.Checked = rsConsulta.Fields("fase_ligacao").Value.ToString.Contains("B")
+                chkFaseC.Checked = rsConsulta.Fields("fase_ligacao").Value.ToString.Contains("C")
+                chkFaseN.Checked = rsConsulta.Fields("fase_ligacao").Value.ToString.Contains("N")
 
                 ' The value must lie within the control's Minimum and Maximum, or the assignment
                 ' throws.

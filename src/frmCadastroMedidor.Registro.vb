@@ -94,7 +94,7 @@ Partial Public Class frmCadastroMedidor
       '***********************************
       '  8) Ativo (existe em operação ?)
       '***********************************
-      sql &= "`ativo` = " & CStr(chkAtivo.Checked) & ", "
+      sql &= "`ativo` = " & chkAtivo.Checked & ", "
 
       '******************************************
       '  9) Identificador do Tipo do Medidor (Almoxarifado)
@@ -274,25 +274,24 @@ Partial Public Class frmCadastroMedidor
 
       ' An empty txtCodigoControle means a new record: no WHERE clause is added and no audit entry
       ' is written before execution.
-      If txtCodigoControle.Text = "" Then
-      Else
+      If txtCodigoControle.Text <> "" Then
          sql &= "WHERE `id` = " & NumeroMySql(txtCodigoControle.Text) & " "
 
          ' This 'O' entry is written before Executar runs, so it exists even when the UPDATE then
          ' fails. CInt throws if the id is not numeric or exceeds the Integer range.
-         SalvarAuditoria("`" & classPrincipal.strBD_Medicao & "`.medidor", CInt(txtCodigoControle.Text), "O", CStr(0), CStr(0), "", "")
+         SalvarAuditoria("`" & classPrincipal.strBD_Medicao & "`.medidor", CInt(txtCodigoControle.Text), "O", "0", "0", "", "")
       End If
 
       If Executar(sql, True, True, 0) Then
 
          If txtCodigoControle.Text = "" Then
             'Cadastro : INSERT
-            txtCodigoControle.Text = CStr(GetLastInsertID("`" & strBD_Medicao & "`.medidor"))
+            txtCodigoControle.Text = GetLastInsertID("`" & strBD_Medicao & "`.medidor")
 
-            SalvarAuditoria("`" & classPrincipal.strBD_Medicao & "`.medidor", CInt(txtCodigoControle.Text), "I", CStr(0), CStr(0), "", "")
+            SalvarAuditoria("`" & classPrincipal.strBD_Medicao & "`.medidor", CInt(txtCodigoControle.Text), "I", "0", "0", "", "")
          Else
             'Edição : UPDATE
-            SalvarAuditoria("`" & classPrincipal.strBD_Medicao & "`.medidor", CInt(txtCodigoControle.Text), "U", CStr(0), CStr(0), "", "")
+            SalvarAuditoria("`" & classPrincipal.strBD_Medicao & "`.medidor", CInt(txtCodigoControle.Text), "U", "0", "0", "", "")
          End If
 
          ' In individual mode the visible code box mirrors the saved id. Batch mode leaves it
@@ -317,7 +316,7 @@ Partial Public Class frmCadastroMedidor
          Exit Sub
       End If
 
-      If MsgBox("Tem certeza de que deseja excluir o medidor selecionado?", CType(MsgBoxStyle.Question + MsgBoxStyle.YesNo, MsgBoxStyle)) = MsgBoxResult.Yes Then
+      If MsgBox("Tem certeza de que deseja excluir o medidor selecionado?", MsgBoxStyle.Question + MsgBoxStyle.YesNo) = MsgBoxResult.Yes Then
 
          Dim sql As String = ""
 

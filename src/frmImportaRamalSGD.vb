@@ -32,7 +32,7 @@ Public Class frmImportaRamalSGD
                 txtTnsNames.Text = strOracleHome & "\NETWORK\ADMIN"
             End If
 
-            cmbServico.DataSource = (New classPrincipal().LoadTNSNames())
+            cmbServico.DataSource = New classPrincipal().LoadTNSNames()
 
             ' The scan does not stop at a match, so the last service name containing the company
             ' sigla is the one selected. The status label ends up showing the last item's name.
@@ -141,8 +141,8 @@ Public Class frmImportaRamalSGD
                             ISOLACAO = IIf(IsDBNull(.Fields("ISOLACAO_RS").Value), "", .Fields("ISOLACAO_RS").Value)
                             FORMACAO = IIf(IsDBNull(.Fields("FORMACAO_RS").Value), "", .Fields("FORMACAO_RS").Value)
                             ESTRUTURA = IIf(IsDBNull(.Fields("ESTRUTURA_RS").Value), "", .Fields("ESTRUTURA_RS").Value)
-                            FASE = Trim(IIf(IsDBNull(.Fields("FASES_RS").Value), "", (.Fields("FASES_RS").Value)))
-                            COMPRIMENTO = IIf(IsDBNull(.Fields("COMPRIMENTO_RS").Value), 0, (.Fields("COMPRIMENTO_RS").Value))
+                            FASE = Trim(IIf(IsDBNull(.Fields("FASES_RS").Value), "", .Fields("FASES_RS").Value))
+                            COMPRIMENTO = IIf(IsDBNull(.Fields("COMPRIMENTO_RS").Value), 0, .Fields("COMPRIMENTO_RS").Value)
 
                             ' Trim only decides whether a lookup happens, and the lookup uses the
                             ' untrimmed value. A blank or null field maps to id 1 without querying
